@@ -263,6 +263,7 @@ Public Class Form1
         End If
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+        If language = "PT" Then lanpt() Else lanen()
         Form2.Show()
     End Sub
 End Class
