@@ -4,6 +4,7 @@
 Module Tests
     Private passed, failed As Integer
     Private ReadOnly shown As New List(Of String)
+    Private Const Hidden As Reflection.BindingFlags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
     Private ReadOnly ini As String = Path.Combine(Application.StartupPath, "Settings.ini")
 
     Private Sub Check(name As String, ok As Boolean)
@@ -14,7 +15,7 @@ Module Tests
     ' Under Mono a MsgBox is a modal form: note its text and close it.
     Private Sub CloseMessages(sender As Object, e As EventArgs)
         For Each box As Form In Application.OpenForms.OfType(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
-            Dim text As String = box.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(box)
+            Dim text As String = box.GetType.GetField("msgbox_text", Hidden).GetValue(box)
             shown.Add(text)
             Console.WriteLine("message: " & text)
             box.Close()
@@ -35,8 +36,12 @@ Module Tests
         Return folder
     End Function
 
+    Private Function FxtPath(game As String) As String
+        Return Path.Combine(game, "cleo", "cleo_text", "carnames.fxt")
+    End Function
+
     Private Function Fxt() As String()
-        Return File.ReadAllLines(Path.Combine(gtapath, "cleo", "cleo_text", "carnames.fxt"))
+        Return File.ReadAllLines(FxtPath(gtapath))
     End Function
 
     Sub Main(args As String())
@@ -68,7 +73,8 @@ Module Tests
     End Function
 
     ' Job 1: the first start writes Settings.ini, opens the settings window on top in English and
-    ' shows Landstalker; without GTASACARS.xml the program shows ErroXml and ends.
+    ' shows Landstalker; without GTASACARS.xml the program shows ErroXml and ends. The same child
+    ' folder, given the XML, serves job 7's Button1, which ends the program too.
     Private Sub StartFirstTime()
         File.Delete(ini)
         GTASACR.My.Forms.Form1.Show()
@@ -105,7 +111,7 @@ Module Tests
         Check("a folder with cleo gets carnames.fxt and is saved", Messages(AddressOf f2.Button1.PerformClick) = "" AndAlso Fxt().Length = 0 AndAlso File.ReadAllLines(ini).Contains("[GTA Path] = " & game) AndAlso f2.IsDisposed)
         Dim other As String = GameFolder(True)
         Directory.CreateDirectory(Path.Combine(other, "cleo", "cleo_text"))
-        File.WriteAllText(Path.Combine(other, "cleo", "cleo_text", "carnames.fxt"), "LANDSTK Dundreary Stallion 1990" & vbLf)
+        File.WriteAllText(FxtPath(other), "LANDSTK Dundreary Stallion 1990" & vbLf)
         GTASACR.My.Forms.Form1.Button3.PerformClick()
         f2 = GTASACR.My.Forms.Form2
         Dim showsSaved As Boolean = f2.Visible AndAlso f2.GTAPTB.Text = game
@@ -116,7 +122,7 @@ Module Tests
 
     ' Job 3: brand, model and year are read back from the in-game name's line in carnames.fxt.
     Private Sub ShowVehicle()
-        File.WriteAllLines(Path.Combine(gtapath, "cleo", "cleo_text", "carnames.fxt"), {"INFERNU Pegassi Infernus Mk II 1985", "BANSHEE Bravado Banshee 900"})
+        File.WriteAllLines(FxtPath(gtapath), {"INFERNU Pegassi Infernus Mk II 1985", "BANSHEE Bravado Banshee 900"})
         Dim f1 As Form1 = GTASACR.My.Forms.Form1
         f1.NCB.Text = "Infernus"
         Check("a vehicle shows its ID, in-game name, brand, multi-word model and year", f1.IDTB.Text = "411" AndAlso f1.IGNTB.Text = "INFERNU" AndAlso f1.MTB.Text = "Pegassi" AndAlso f1.MOTB.Text = "Infernus Mk II" AndAlso f1.ATB.Text = "1985")
@@ -183,16 +189,16 @@ Module Tests
         Dim f1 As Form1 = GTASACR.My.Forms.Form1
         f1.Button2.PerformClick()
         ' Without a window manager X keeps the window shown, so the state that the form asked for is read.
-        Check("Button2 minimizes", GetType(Form).GetField("window_state", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f1) = FormWindowState.Minimized)
+        Check("Button2 minimizes", GetType(Form).GetField("window_state", Hidden).GetValue(f1) = FormWindowState.Minimized)
         f1.WindowState = FormWindowState.Normal
         GTASACR.My.Forms.Form2.Show()
         For Each form As Form In {f1, GTASACR.My.Forms.Form2}
             Dim header As Control = form.Controls("Header")
             Dim start As Point = form.Location
             Cursor.Position = start + New Size(20, 10)
-            GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(header, {New MouseEventArgs(MouseButtons.Left, 1, 20, 10, 0)})
+            GetType(Control).GetMethod("OnMouseDown", Hidden).Invoke(header, {New MouseEventArgs(MouseButtons.Left, 1, 20, 10, 0)})
             Cursor.Position = start + New Size(70, 40)
-            GetType(Control).GetMethod("OnMouseMove", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(header, {New MouseEventArgs(MouseButtons.Left, 0, 70, 40, 0)})
+            GetType(Control).GetMethod("OnMouseMove", Hidden).Invoke(header, {New MouseEventArgs(MouseButtons.Left, 0, 70, 40, 0)})
             Check("dragging the header moves " & form.Name, form.Location = start + New Size(50, 30))
         Next
     End Sub
