@@ -42,9 +42,10 @@ Public Class Form1
             Dim linha As String
             linha = lereg.ReadLine()
             ' The first line is read but never checked, which skips the "#" header written on
-            ' creation. After that the loop reads one line per pass.
+            ' creation. After that the loop reads one line per pass, up to the end of the file.
             Do While linha <> Nothing
                 linha = lereg.ReadLine
+                If linha Is Nothing Then Exit Do
                 If linha.StartsWith("[GTA Path] = ") Then
                     gtapath = Replace(linha, "[GTA Path] = ", "", 1, -1, CompareMethod.Binary)
                 End If
@@ -71,6 +72,10 @@ Public Class Form1
 
                 End If
             Loop
+            ' Without a PT or EN language the program starts in English, as on the first start.
+            lereg.Close()
+            LCB.Text = "English"
+            loadonce()
         Else
             ' A new settings file starts with an empty path and language. Form2 is opened on top
             ' so the user can pick a directory, and English is the default.
@@ -102,6 +107,7 @@ Public Class Form1
                         End If
                 End Select
             Loop
+            reader.Close()
             NCB.Text = "Landstalker"
         Else
             MsgBox(ErroXml)
@@ -126,10 +132,9 @@ Public Class Form1
             Else
 
                 For i As Integer = 0 To nome.Length - 1
-                    ' Matching uses Contains, so every line holding the in-game name is replaced,
-                    ' and the whole file is written once per match. An empty IGNTB is contained in
-                    ' every line.
-                    If nome(i).Contains(IGNTB.Text) Then
+                    ' Every line whose first word is the in-game name, as marcamodelo reads it, is
+                    ' replaced, and the whole file is written once per match.
+                    If nome(i).Split(" "c)(0) = IGNTB.Text Then
                         ' Brand, model and year are trimmed on both sides; the in-game name is
                         ' written as shown.
                         model = LTrim(MTB.Text) 'remove space from left side.
@@ -156,7 +161,7 @@ Public Class Form1
                         ifexist = True
                     End If
                 Next
-                ' A new line is appended only when no existing line contained the in-game name.
+                ' A new line is appended only when no existing line starts with the in-game name.
                 If ifexist = False Then
                     model = LTrim(MTB.Text)
                     model = RTrim(model)
@@ -238,9 +243,9 @@ Public Class Form1
         numLinha = nomes.Length
         Using sw As StreamWriter = New StreamWriter(carnamefile)
             For Each txtline As String In nomes
-                ' Every line containing the in-game name is dropped, and the file is rewritten
-                ' even when nothing matched.
-                If Not txtline.Contains(IGNTB.Text) Then
+                ' Every line whose first word is the in-game name is dropped, and the file is
+                ' rewritten even when nothing matched.
+                If txtline.Split(" "c)(0) <> IGNTB.Text Then
                     sw.WriteLine(txtline)
                 End If
             Next
@@ -253,9 +258,10 @@ Public Class Form1
         YT = True
         If IsNumeric(ATB.Text) = True Then
             ' Both bounds are exclusive, so years 1901 to 2024 pass; for example "1900" is
-            ' rejected and cleared, while "1901" is kept. Text that is not numeric skips the check
-            ' and leaves YT True.
-            If (1900 < (Convert.ToInt32(ATB.Text)) And 2025 > (Convert.ToInt32(ATB.Text))) = False Then
+            ' rejected and cleared, as is a number that is not whole such as "1990.5", while
+            ' "1901" is kept. Text that is not numeric skips the check and leaves YT True.
+            Dim ano As Integer
+            If (Integer.TryParse(ATB.Text, ano) And 1900 < ano And 2025 > ano) = False Then
                 MsgBox(AINV)
                 ATB.Text = ""
                 YT = False

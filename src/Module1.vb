@@ -38,6 +38,7 @@ Module Module1
             End Select
 
         End While
+        currentXmlfile.Close()
     End Sub
     Public Sub marcamodelo()
         ' These are cleared first so that a vehicle without an entry, or a missing carnames.fxt,
@@ -53,11 +54,11 @@ Module Module1
                     ' The comparison is case-sensitive against the upper-cased in-game name, and a
                     ' later matching line overwrites an earlier one.
                     If words(0) = Form1.IGNTB.Text Then
-                        Form1.MTB.Text = words(1)
+                        Form1.MTB.Text = If(words.Length > 1, words(1), "")
                         Form1.MOTB.Text = ""
                         Form1.ATB.Text = ""
                         ' Lines are split on single spaces as "name make model… [year]". The last
-                        ' word counts as a year only if it is numeric and between 1901 and 2024;
+                        ' word counts as a year only if it is a whole number between 1901 and 2024;
                         ' otherwise it joins the model. "KEY Maker Alpha Beta 1967" gives make
                         ' Maker, model "Alpha Beta" and year 1967. Two spaces in a row add an
                         ' empty word to the count, and lines of more than seven words set only the
@@ -66,7 +67,7 @@ Module Module1
                             Form1.MOTB.Text = words(2)
                             Form1.ATB.Text = ""
                         ElseIf words.Length = 4 Then
-                            If IsNumeric(words(3)) Then
+                            If Integer.TryParse(words(3), Nothing) Then
                                 If 1900 < Convert.ToInt32(words(3)) And 2025 > Convert.ToInt32(words(3)) Then
                                     Form1.ATB.Text = words(3)
                                     Form1.MOTB.Text = words(2)
@@ -77,7 +78,7 @@ Module Module1
                                 Form1.MOTB.Text = words(2) & " " & words(3)
                             End If
                         ElseIf words.Length = 5 Then
-                            If IsNumeric(words(4)) Then
+                            If Integer.TryParse(words(4), Nothing) Then
                                 If 1900 < Convert.ToInt32(words(4)) And 2025 > Convert.ToInt32(words(4)) Then
                                     Form1.ATB.Text = words(4)
                                     Form1.MOTB.Text = words(2) & " " & words(3)
@@ -88,7 +89,7 @@ Module Module1
                                 Form1.MOTB.Text = words(2) & " " & words(3) & " " & words(4)
                             End If
                         ElseIf words.Length = 6 Then
-                            If IsNumeric(words(5)) Then
+                            If Integer.TryParse(words(5), Nothing) Then
                                 If 1900 < Convert.ToInt32(words(5)) And 2025 > Convert.ToInt32(words(5)) Then
                                     Form1.ATB.Text = words(5)
                                     Form1.MOTB.Text = words(2) & " " & words(3) & " " & words(4)
@@ -99,7 +100,7 @@ Module Module1
                                 Form1.MOTB.Text = words(2) & " " & words(3) & " " & words(4) & " " & words(5)
                             End If
                         ElseIf words.Length = 7 Then
-                            If IsNumeric(words(6)) Then
+                            If Integer.TryParse(words(6), Nothing) Then
                                 If 1900 < Convert.ToInt32(words(6)) And 2025 > Convert.ToInt32(words(6)) Then
                                     Form1.ATB.Text = words(6)
                                     Form1.MOTB.Text = words(2) & " " & words(3) & " " & words(4) & " " & words(5)

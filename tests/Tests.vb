@@ -122,30 +122,34 @@ Module Tests
 
     ' Job 3: brand, model and year are read back from the in-game name's line in carnames.fxt.
     Private Sub ShowVehicle()
-        File.WriteAllLines(FxtPath(gtapath), {"INFERNU Pegassi Infernus Mk II 1985", "BANSHEE Bravado Banshee 900"})
+        File.WriteAllLines(FxtPath(gtapath), {"INFERNU Pegassi Infernus Mk II 1985", "BANSHEE Bravado Banshee 900", "MTBIKE Pedal Trail 2.0"})
         Dim f1 As Form1 = GTASACR.My.Forms.Form1
         f1.NCB.Text = "Infernus"
         Check("a vehicle shows its ID, in-game name, brand, multi-word model and year", f1.IDTB.Text = "411" AndAlso f1.IGNTB.Text = "INFERNU" AndAlso f1.MTB.Text = "Pegassi" AndAlso f1.MOTB.Text = "Infernus Mk II" AndAlso f1.ATB.Text = "1985")
         f1.NCB.Text = "Banshee"
-        Check("a last word outside 1901-2024 joins the model", f1.MTB.Text = "Bravado" AndAlso f1.MOTB.Text = "Banshee 900" AndAlso f1.ATB.Text = "")
+        Dim outside As Boolean = f1.MTB.Text = "Bravado" AndAlso f1.MOTB.Text = "Banshee 900" AndAlso f1.ATB.Text = ""
+        f1.NCB.Text = "Mountain Bike"
+        Check("a last word outside 1901-2024 or not whole joins the model", outside AndAlso f1.MTB.Text = "Pedal" AndAlso f1.MOTB.Text = "Trail 2.0" AndAlso f1.ATB.Text = "")
         f1.NCB.Text = "Cheetah"
         Check("a vehicle without a line shows blanks", f1.IGNTB.Text = "CHEETAH" AndAlso f1.MTB.Text = "" AndAlso f1.MOTB.Text = "" AndAlso f1.ATB.Text = "")
     End Sub
 
     ' Job 4: Save appends a new line, replaces an existing one, and refuses a bad year or empty boxes.
+    ' BIKE is part of MTBIKE, whose line stays.
     Private Sub SaveName()
         Dim f1 As Form1 = GTASACR.My.Forms.Form1
+        f1.NCB.Text = "Bike"
         Dim others As String() = Fxt()
-        f1.MTB.Text = " Grotti "
-        f1.MOTB.Text = "Cheetah Classic"
+        f1.MTB.Text = " Pedal "
+        f1.MOTB.Text = "Road Classic"
         f1.ATB.Text = "1992"
         f1.Save.PerformClick()
-        Check("a new name is appended and shown again", Fxt().SequenceEqual(others.Concat({"CHEETAH Grotti Cheetah Classic 1992"})) AndAlso f1.MTB.Text = "Grotti" AndAlso f1.ATB.Text = "1992")
-        f1.MOTB.Text = "Turismo"
+        Check("a new name is appended and shown again", Fxt().SequenceEqual(others.Concat({"BIKE Pedal Road Classic 1992"})) AndAlso f1.MTB.Text = "Pedal" AndAlso f1.ATB.Text = "1992")
+        f1.MOTB.Text = "Racer"
         f1.ATB.Text = ""
         f1.Save.PerformClick()
         Dim saved As String() = Fxt()
-        Check("an existing name is replaced", saved.SequenceEqual(others.Concat({"CHEETAH Grotti Turismo"})))
+        Check("an existing name is replaced", saved.SequenceEqual(others.Concat({"BIKE Pedal Racer"})))
         f1.ATB.Text = "2025"
         Check("a year outside 1901-2024 gives AINV, clears the year and writes nothing", Messages(AddressOf f1.Save.PerformClick) = AINV AndAlso f1.ATB.Text = "" AndAlso Fxt().SequenceEqual(saved))
         f1.MTB.Text = ""
@@ -153,17 +157,16 @@ Module Tests
         Check("empty boxes give ErroCXV and write nothing", Messages(AddressOf f1.Save.PerformClick) = ErroCXV AndAlso Fxt().SequenceEqual(saved))
     End Sub
 
-    ' Job 5: Delete drops the vehicle's line, keeps the others and clears the boxes.
+    ' Job 5: Delete drops the vehicle's line, keeps the others (MTBIKE's too) and clears the boxes.
     Private Sub DeleteName()
         Dim f1 As Form1 = GTASACR.My.Forms.Form1
-        f1.NCB.Text = "Infernus"
-        Dim others As String() = Fxt().Where(Function(line) Not line.StartsWith("INFERNU")).ToArray
+        Dim others As String() = Fxt().Where(Function(line) Not line.StartsWith("BIKE ")).ToArray
         f1.Button4.PerformClick()
-        Check("Delete drops the line, keeps the others and clears the boxes", Fxt().SequenceEqual(others) AndAlso others.Length = 2 AndAlso f1.MTB.Text & f1.MOTB.Text & f1.ATB.Text = "")
+        Check("Delete drops the line, keeps the others and clears the boxes", Fxt().SequenceEqual(others) AndAlso others.Length = 3 AndAlso f1.MTB.Text & f1.MOTB.Text & f1.ATB.Text = "")
     End Sub
 
     ' Job 6: the language switches both windows, is stored in Settings.ini and comes back at the
-    ' next start.
+    ' next start; a start without one comes up in English.
     Private Sub Language()
         Dim f1 As Form1 = GTASACR.My.Forms.Form1
         f1.LCB.Text = "Português"
@@ -182,6 +185,11 @@ Module Tests
         Check("the next start reads the folder and Portuguese back", f1.LCB.Text = "Português" AndAlso f1.ml.Text = "Marca:" AndAlso gtapath = saved AndAlso Not GTASACR.My.Forms.Form2.Visible)
         f1.LCB.Text = "English"
         Check("English switches the labels back and stores EN", File.ReadAllLines(ini).Contains("[Language] = EN") AndAlso f1.ml.Text = "Brand:")
+        File.WriteAllText(ini, File.ReadAllText(ini).Replace("[Language] = EN", "[Language] = "))
+        f1.Close()
+        GTASACR.My.Forms.Form1.Show()
+        f1 = GTASACR.My.Forms.Form1
+        Check("a start without a language comes up in English with the vehicles", f1.LCB.Text = "English" AndAlso f1.NCB.Items.Count = 212 AndAlso File.ReadAllLines(ini).Contains("[Language] = EN"))
     End Sub
 
     ' Job 7: Button2 minimizes the main window and dragging the header moves either window.
