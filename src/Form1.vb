@@ -120,7 +120,7 @@ Public Class Form1
     Private Sub Save_Click(sender As Object, e As EventArgs) Handles Save.Click
         testarano()
         If YT = True Then
-            Dim model, brand, ano As String
+            Dim brand, model, ano As String
             Dim carnamefile As String = gtapath & "\cleo\cleo_text\carnames.fxt"
             Dim nomes As String() = IO.File.ReadAllLines(carnamefile)
             Dim nome As String() = nomes
@@ -137,10 +137,10 @@ Public Class Form1
                     If nome(i).Split(" "c)(0) = IGNTB.Text Then
                         ' Brand, model and year are trimmed on both sides; the in-game name is
                         ' written as shown.
-                        model = LTrim(MTB.Text) 'remove space from left side.
-                        model = RTrim(model) 'remove space from the right side.
-                        brand = LTrim(MOTB.Text)
-                        brand = RTrim(brand)
+                        brand = LTrim(MTB.Text) 'remove space from left side.
+                        brand = RTrim(brand) 'remove space from the right side.
+                        model = LTrim(MOTB.Text)
+                        model = RTrim(model)
 
 
                         If ATB.Text = "" Then
@@ -148,12 +148,12 @@ Public Class Form1
                             ' Line layout is in-game name, MTB, MOTB and an optional year,
                             ' separated by single spaces. For example "ABC", " X ", "Y", "2000"
                             ' gives "ABC X Y 2000".
-                            Dim newlin As String = IGNTB.Text & " " & model & " " & brand
+                            Dim newlin As String = IGNTB.Text & " " & brand & " " & model
                             nome(i) = newlin
                         Else
                             ano = LTrim(ATB.Text)
                             ano = RTrim(ano)
-                            Dim newlin As String = IGNTB.Text & " " & model & " " & brand & " " & ano
+                            Dim newlin As String = IGNTB.Text & " " & brand & " " & model & " " & ano
                             nome(i) = newlin
 
                         End If
@@ -163,20 +163,20 @@ Public Class Form1
                 Next
                 ' A new line is appended only when no existing line starts with the in-game name.
                 If ifexist = False Then
-                    model = LTrim(MTB.Text)
-                    model = RTrim(model)
-                    brand = LTrim(MOTB.Text)
+                    brand = LTrim(MTB.Text)
                     brand = RTrim(brand)
+                    model = LTrim(MOTB.Text)
+                    model = RTrim(model)
                     If ATB.Text = "" Then
 
-                        Dim lines As String = IGNTB.Text & " " & model & " " & brand
+                        Dim lines As String = IGNTB.Text & " " & brand & " " & model
                         Using sw As StreamWriter = New StreamWriter(carnamefile, True)
                             sw.WriteLine(lines)
                         End Using
                     Else
                         ano = LTrim(ATB.Text)
                         ano = RTrim(ano)
-                        Dim lines As String = IGNTB.Text & " " & model & " " & brand & " " & ano
+                        Dim lines As String = IGNTB.Text & " " & brand & " " & model & " " & ano
                         Using sw As StreamWriter = New StreamWriter(carnamefile, True)
                             sw.WriteLine(lines)
                         End Using
