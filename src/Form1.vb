@@ -79,16 +79,14 @@ Public Class Form1
         Else
             ' A new settings file starts with an empty path and language. Form2 is opened on top
             ' so the user can pick a directory, and English is the default.
-            Dim sw As StreamWriter = File.CreateText(Application.StartupPath + "\Settings.ini")
+            Dim sw As New StreamWriter(Application.StartupPath + "\Settings.ini")
+            sw.WriteLine("#GTA SA CAR RENAME SETTINGS")
+            sw.WriteLine("#Version: 1.0")
+            sw.WriteLine("#Creator: Tomas Ferreira")
+            sw.WriteLine(" ")
+            sw.WriteLine("[GTA Path] = ")
+            sw.WriteLine("[Language] = ")
             sw.Close()
-            Dim linha As New StreamWriter(Application.StartupPath + "\Settings.ini")
-            linha.WriteLine("#GTA SA CAR RENAME SETTINGS")
-            linha.WriteLine("#Version: 1.0")
-            linha.WriteLine("#Creator: Tomas Ferreira")
-            linha.WriteLine(" ")
-            linha.WriteLine("[GTA Path] = ")
-            linha.WriteLine("[Language] = ")
-            linha.Close()
             Form2.Show()
             Form2.TopMost = True
             LCB.Text = "English"
@@ -103,7 +101,7 @@ Public Class Form1
                 Select Case reader.NodeType
                     Case XmlNodeType.Element
                         If reader.Name = "Name" Then
-                            NCB.Items.Add(reader.ReadInnerXml.ToString())
+                            NCB.Items.Add(reader.ReadInnerXml)
                         End If
                 End Select
             Loop
@@ -123,7 +121,6 @@ Public Class Form1
             Dim brand, model, ano As String
             Dim carnamefile As String = gtapath & "\cleo\cleo_text\carnames.fxt"
             Dim nomes As String() = IO.File.ReadAllLines(carnamefile)
-            Dim nome As String() = nomes
             Dim ifexist As Boolean = False
             ' And binds tighter than Or, so the message appears only when all three boxes are
             ' empty, or all three hold exactly one space.
@@ -131,10 +128,10 @@ Public Class Form1
                 MsgBox(ErroCXV)
             Else
 
-                For i As Integer = 0 To nome.Length - 1
+                For i As Integer = 0 To nomes.Length - 1
                     ' Every line whose first word is the in-game name, as marcamodelo reads it, is
                     ' replaced, and the whole file is written once per match.
-                    If nome(i).Split(" "c)(0) = IGNTB.Text Then
+                    If nomes(i).Split(" "c)(0) = IGNTB.Text Then
                         ' Brand, model and year are trimmed on both sides; the in-game name is
                         ' written as shown.
                         brand = LTrim(MTB.Text) 'remove space from left side.
@@ -149,15 +146,15 @@ Public Class Form1
                             ' separated by single spaces. For example "ABC", " X ", "Y", "2000"
                             ' gives "ABC X Y 2000".
                             Dim newlin As String = IGNTB.Text & " " & brand & " " & model
-                            nome(i) = newlin
+                            nomes(i) = newlin
                         Else
                             ano = LTrim(ATB.Text)
                             ano = RTrim(ano)
                             Dim newlin As String = IGNTB.Text & " " & brand & " " & model & " " & ano
-                            nome(i) = newlin
+                            nomes(i) = newlin
 
                         End If
-                        File.WriteAllLines(carnamefile, nome)
+                        File.WriteAllLines(carnamefile, nomes)
                         ifexist = True
                     End If
                 Next
@@ -239,8 +236,6 @@ Public Class Form1
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim carnamefile As String = gtapath & "\cleo\cleo_text\carnames.fxt"
         Dim nomes As String() = IO.File.ReadAllLines(carnamefile)
-        Dim numLinha As Integer = 0
-        numLinha = nomes.Length
         Using sw As StreamWriter = New StreamWriter(carnamefile)
             For Each txtline As String In nomes
                 ' Every line whose first word is the in-game name is dropped, and the file is

@@ -10,26 +10,23 @@ Module Module1
     Public AINV As String
 
     Public Sub loadFXT()
-        Dim textReader As New Xml.XmlTextReader(xmlPath)
+        Dim currentXmlfile As New Xml.XmlTextReader(xmlPath)
         ' With no resolver, external resources that the XML references are not fetched.
-        textReader.XmlResolver = Nothing
-        Dim currentXmlfile As Xml.XmlReader = textReader
-        Dim objXmlNode As Xml.XmlNodeType
+        currentXmlfile.XmlResolver = Nothing
         While currentXmlfile.Read
-            objXmlNode = currentXmlfile.NodeType
-            Select Case objXmlNode
+            Select Case currentXmlfile.NodeType
                 Case Xml.XmlNodeType.Element
                     If currentXmlfile.Name = "ID" Then
                         ' Each vehicle's ID and InGameName must come before its Name element,
                         ' because they are only held here and are used once a Name matches
                         ' NCB.Text.
-                        Form1.ID = currentXmlfile.ReadInnerXml.ToString
+                        Form1.ID = currentXmlfile.ReadInnerXml
                     End If
                     If currentXmlfile.Name = "InGameName" Then
-                        Form1.InGameName = currentXmlfile.ReadInnerXml.ToString
+                        Form1.InGameName = currentXmlfile.ReadInnerXml
                     End If
                     If currentXmlfile.Name = "Name" Then
-                        If Form1.NCB.Text = currentXmlfile.ReadInnerXml.ToString Then
+                        If Form1.NCB.Text = currentXmlfile.ReadInnerXml Then
                             Form1.IDTB.Text = Form1.ID
                             Form1.IGNTB.Text = Form1.InGameName.ToUpper
                             marcamodelo()
