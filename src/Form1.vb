@@ -47,13 +47,13 @@ Public Class Form1
                 linha = lereg.ReadLine
                 If linha Is Nothing Then Exit Do
                 If linha.StartsWith("[GTA Path] = ") Then
-                    gtapath = Replace(linha, "[GTA Path] = ", "", 1, -1, CompareMethod.Binary)
+                    gtapath = Replace(linha, "[GTA Path] = ", "")
                 End If
                 ' Finding the language line ends the scan, so "[GTA Path]" is read only when it
                 ' comes before it, as in the file written on creation.
                 If linha.StartsWith("[Language] = ") Then
 
-                    Dim LG As String = Replace(linha, "[Language] = ", "", 1, -1, CompareMethod.Binary)
+                    Dim LG As String = Replace(linha, "[Language] = ", "")
                     ' PT is tested before EN, and any value containing "PT" counts as Portuguese.
                     If LG.Contains("PT") Then
                         lereg.Close()
