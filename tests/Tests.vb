@@ -1,4 +1,4 @@
-' The program's jobs, run through its own Form1, Form2 and Module1 as the program joins them:
+' What the program does, run through its own Form1, Form2 and Module1 as the program joins them:
 ' GTASACARS.xml and Settings.ini beside this exe, the default form instances, and a temporary
 ' stand-in game folder. Ends with "N passed, N failed".
 Module Tests
@@ -72,9 +72,9 @@ Module Tests
         Return child.StandardOutput.ReadToEnd()
     End Function
 
-    ' Job 1: the first start writes Settings.ini, opens the settings window on top in English and
+    ' The first start writes Settings.ini, opens the settings window on top in English and
     ' shows Landstalker; without GTASACARS.xml the program shows ErroXml and ends. The same child
-    ' folder, given the XML, serves job 7's Button1, which ends the program too.
+    ' folder, given the XML, serves Form1's Button1, which ends the program too.
     Private Sub StartFirstTime()
         File.Delete(ini)
         GTASACR.My.Forms.Form1.Show()
@@ -94,7 +94,7 @@ Module Tests
         Check("Button1 ends the program", output = "")
     End Sub
 
-    ' Job 2: Save Directory refuses an empty box and a folder without cleo, takes a good one, and
+    ' Save Directory refuses an empty box and a folder without cleo, takes a good one, and
     ' a new one chosen from Button3 replaces it.
     Private Sub ChooseGameFolder()
         Dim f2 As Form2 = GTASACR.My.Forms.Form2
@@ -120,7 +120,7 @@ Module Tests
         Check("Button3 reopens it, and a new folder replaces the old one and reloads the vehicle", showsSaved AndAlso File.ReadAllLines(ini).Contains("[GTA Path] = " & other) AndAlso Not File.ReadAllText(ini).Contains(game) AndAlso GTASACR.My.Forms.Form1.MTB.Text = "Dundreary" AndAlso Fxt().Length = 1)
     End Sub
 
-    ' Job 3: brand, model and year are read back from the in-game name's line in carnames.fxt.
+    ' Brand, model and year are read back from the in-game name's line in carnames.fxt.
     Private Sub ShowVehicle()
         File.WriteAllLines(FxtPath(gtapath), {"INFERNU Pegassi Infernus Mk II 1985", "BANSHEE Bravado Banshee 900", "MTBIKE Pedal Trail 2.0"})
         Dim f1 As Form1 = GTASACR.My.Forms.Form1
@@ -134,7 +134,7 @@ Module Tests
         Check("a vehicle without a line shows blanks", f1.IGNTB.Text = "CHEETAH" AndAlso f1.MTB.Text = "" AndAlso f1.MOTB.Text = "" AndAlso f1.ATB.Text = "")
     End Sub
 
-    ' Job 4: Save appends a new line, replaces an existing one, and refuses a bad year or empty boxes.
+    ' Save appends a new line, replaces an existing one, and refuses a bad year or empty boxes.
     ' BIKE is part of MTBIKE, whose line stays.
     Private Sub SaveName()
         Dim f1 As Form1 = GTASACR.My.Forms.Form1
@@ -157,7 +157,7 @@ Module Tests
         Check("empty boxes give ErroCXV and write nothing", Messages(AddressOf f1.Save.PerformClick) = ErroCXV AndAlso Fxt().SequenceEqual(saved))
     End Sub
 
-    ' Job 5: Delete drops the vehicle's line, keeps the others (MTBIKE's too) and clears the boxes.
+    ' Delete drops the vehicle's line, keeps the others (MTBIKE's too) and clears the boxes.
     Private Sub DeleteName()
         Dim f1 As Form1 = GTASACR.My.Forms.Form1
         Dim others As String() = Fxt().Where(Function(line) Not line.StartsWith("BIKE ")).ToArray
@@ -165,7 +165,7 @@ Module Tests
         Check("Delete drops the line, keeps the others and clears the boxes", Fxt().SequenceEqual(others) AndAlso others.Length = 3 AndAlso f1.MTB.Text & f1.MOTB.Text & f1.ATB.Text = "")
     End Sub
 
-    ' Job 6: the language switches both windows, is stored in Settings.ini and comes back at the
+    ' The language switches both windows, is stored in Settings.ini and comes back at the
     ' next start; a start without one comes up in English.
     Private Sub Language()
         Dim f1 As Form1 = GTASACR.My.Forms.Form1
@@ -192,7 +192,7 @@ Module Tests
         Check("a start without a language comes up in English with the vehicles", f1.LCB.Text = "English" AndAlso f1.NCB.Items.Count = 212 AndAlso File.ReadAllLines(ini).Contains("[Language] = EN"))
     End Sub
 
-    ' Job 7: Button2 minimizes the main window and dragging the header moves either window.
+    ' Button2 minimizes the main window and dragging the header moves either window.
     Private Sub TheWindow()
         Dim f1 As Form1 = GTASACR.My.Forms.Form1
         f1.Button2.PerformClick()
